@@ -1,0 +1,524 @@
+''' <summary>
+''' Search form. Each result row fills the list as Category, ID, Quote, AuthorID and Remark, so
+''' every category table must keep its first five columns in that order.
+''' </summary>
+Public Class frmSearch
+#Region " Declaration "
+    ' ### Database Declaration  ###
+    Dim mds As New DataSet
+    ''' <summary>
+    ''' Holds the author table "tblAuthor" apart from mds, so loading an author does not clear the
+    ''' quote results.
+    ''' </summary>
+    Dim mds2 As New DataSet
+    Dim mdr As DataRow
+    Dim mdt As DataTable
+
+    ' ### ARRAY Declaration ###
+    Dim mastrAuthorID(200) As String
+    ''' <summary>
+    ''' Same index as the cboAuthor items, filled together in TABULATEAUTHORBOX, with slots 0 to
+    ''' 200.
+    ''' </summary>
+    Dim mastrAuthorName(200) As String
+
+    ' ### INTEGER, STRING & BOOLEAN Declaration ###
+    Dim mstrCurrentAuthorID As String = ""
+#End Region
+
+#Region " Button "
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        ' btnOK is also the form's CancelButton, so Escape reaches this too.
+        Dispose()
+    End Sub
+
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
+        POPULATEKEYWORD()
+    End Sub
+
+#End Region
+
+#Region " STORED PROCEDURE ( SP ) "
+    ''' <summary>
+    ''' Builds exactly one of four queries from the keyword, author and category boxes. Jet takes
+    ''' the ? parameters by position, so lstValues must match the ? marks in count and order.
+    ''' </summary>
+    Public Sub POPULATEKEYWORD()
+        Dim strText As String = txtSearch.Text.Trim
+        Dim intText As String = cboAuthor.Text.Trim
+        Dim intCat As String = cboCategory.Text.Trim
+        ' An empty box gives "%%", which matches every quote. "love" becomes "%love%".
+        Dim strKeyword As String = "%" & txtSearch.Text & "%"
+        Dim lstValues As New System.Collections.Generic.List(Of Object)
+        Dim intTable As Integer
+        Dim intAuthorNo, intCatNo, intOption As Integer
+        Dim vstrLV As ListViewItem
+        Dim mstrSQL As String
+
+        'None = 0, One = 1, Two = 2, Three = 3, Four = 4
+        '---------------------------------------
+        '1 - SEARCH BY KEYWORD - STRTEXT
+        '2 - SEARCH BY QUOTE AUTHOR - INTAUTHOR
+        '3 - SEARCH BY CATEGORY - INTCATEGORY
+        '4 - SEARCH BY COMBINATION OF AUTHOR AND CATEGORY 
+        '---------------------------------------
+
+        If cboAuthor.SelectedIndex = -1 Then
+            ' Text typed into the box that is not a list item is dropped, so the tests below see
+            ' an empty box.
+            cboAuthor.Text = ""
+        End If
+        If cboCategory.SelectedIndex = -1 Then
+            cboCategory.Text = ""
+        End If
+
+        If cboAuthor.Text = "" Then
+            ' Keeps SelectedIndex -1 and empty text in step, which makes the four option tests
+            ' below mutually exclusive.
+            cboAuthor.SelectedIndex = -1
+        End If
+        If cboCategory.Text = "" Then
+            cboCategory.SelectedIndex = -1
+        End If
+
+        'Get instruction to do SQL query
+        If cboAuthor.Text = "" AndAlso cboCategory.Text = "" Then
+            intOption = 1 'search by KEYWORD ONLY
+            ' UNION needs every table to share the same column layout, and it drops duplicate
+            ' rows. There is one ? per table, so 10 values.
+            mstrSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM " & "02Wisdom WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM " & "03Motivation WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM " & "04Education WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM " & "05Lovefriend WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM " & "06Religion WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM " & "07Investment WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM " & "08Life WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM " & "09Politics WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM " & "10Humour WHERE QUOTE1 LIKE ?"
+            lstValues.Clear()
+            For intTable = 1 To 10
+                lstValues.Add(strKeyword)
+            Next
+        End If
+
+        If Not cboAuthor.SelectedIndex = -1 AndAlso cboCategory.Text = "" Then
+            intOption = 2 ' SEARCH BY AUTHOR ID ONLY
+            intAuthorNo = cboAuthor.SelectedIndex
+            ' Two ? per table, keyword first and then author ID, so 20 values in that order.
+            mstrSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?" _
+                    & " UNION (SELECT * FROM " & "02Wisdom WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM " & "03Motivation WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM " & "04Education WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM " & "05Lovefriend WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM " & "06Religion WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM " & "07Investment WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM " & "08Life WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM " & "09Politics WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM " & "10Humour WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)"
+            lstValues.Clear()
+            For intTable = 1 To 10
+                lstValues.Add(strKeyword)
+                ' Relies on the combo index matching the mastrAuthorID index.
+                lstValues.Add(mastrAuthorID(intAuthorNo))
+            Next
+        End If
+
+        If Not cboCategory.SelectedIndex = -1 AndAlso cboAuthor.Text = "" Then
+            'check for category first and combine with keyword search, then check with combination of category and author
+            intOption = 3 ' Search by Category ONLY
+            ' Case numbers follow the order of the cboCategory items in the designer, so index 0
+            ' "General" maps to 01General.
+            Select Case cboCategory.SelectedIndex
+                Case 0
+                    mstrSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ?"
+                Case 1
+                    mstrSQL = "SELECT * FROM " & "02Wisdom WHERE QUOTE1 LIKE ?"
+                Case 2
+                    mstrSQL = "SELECT * FROM " & "03Motivation WHERE QUOTE1 LIKE ?"
+                Case 3
+                    mstrSQL = "SELECT * FROM " & "04Education WHERE QUOTE1 LIKE ?"
+                Case 4
+                    mstrSQL = "SELECT * FROM " & "05Lovefriend WHERE QUOTE1 LIKE ?"
+                Case 5
+                    mstrSQL = "SELECT * FROM " & "06Religion WHERE QUOTE1 LIKE ?"
+                Case 6
+                    mstrSQL = "SELECT * FROM " & "07Investment WHERE QUOTE1 LIKE ?"
+                Case 7
+                    mstrSQL = "SELECT * FROM " & "08Life WHERE QUOTE1 LIKE ?"
+                Case 8
+                    mstrSQL = "SELECT * FROM " & "09Politics WHERE QUOTE1 LIKE ?"
+                Case 9
+                    mstrSQL = "SELECT * FROM " & "10Humour WHERE QUOTE1 LIKE ?"
+            End Select
+            lstValues.Clear()
+            lstValues.Add(strKeyword)
+
+        End If
+
+
+        If Not cboCategory.SelectedIndex = -1 AndAlso Not cboAuthor.SelectedIndex = -1 Then
+            intOption = 4
+            intAuthorNo = cboAuthor.SelectedIndex
+            Select Case cboCategory.SelectedIndex
+
+                Case 0
+                    mstrSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ?"
+                Case 1
+                    mstrSQL = "SELECT * FROM " & "02Wisdom WHERE QUOTE1 LIKE ?"
+                Case 2
+                    mstrSQL = "SELECT * FROM " & "03Motivation WHERE QUOTE1 LIKE ?"
+                Case 3
+                    mstrSQL = "SELECT * FROM " & "04Education WHERE QUOTE1 LIKE ?"
+                Case 4
+                    mstrSQL = "SELECT * FROM " & "05Lovefriend WHERE QUOTE1 LIKE ?"
+                Case 5
+                    mstrSQL = "SELECT * FROM " & "06Religion WHERE QUOTE1 LIKE ?"
+                Case 6
+                    mstrSQL = "SELECT * FROM " & "07Investment WHERE QUOTE1 LIKE ?"
+                Case 7
+                    mstrSQL = "SELECT * FROM " & "08Life WHERE QUOTE1 LIKE ?"
+                Case 8
+                    mstrSQL = "SELECT * FROM " & "09Politics WHERE QUOTE1 LIKE ?"
+                Case 9
+                    mstrSQL = "SELECT * FROM " & "10Humour WHERE QUOTE1 LIKE ?"
+            End Select
+            ' Only this option sorts its results.
+            mstrSQL = mstrSQL & " AND AUTHORID LIKE ? ORDER BY ID"
+            lstValues.Clear()
+            lstValues.Add(strKeyword)
+            lstValues.Add(mastrAuthorID(cboAuthor.SelectedIndex))
+
+        End If
+
+        If mstrSQL = "" Then
+            MsgBox("error! strSQL sill nothing at this stage!!")
+        End If
+
+        ' "ALL" fills mds as "tblQuote", so Tables(0) below is that result.
+        CONNECTDATA(mstrSQL, "ALL", lstValues.ToArray())
+        mdt = mds.Tables(0)
+
+        lvSearch.Items.Clear()
+
+        ' Column 0 holds the category name, which DISPLAYLISTVIEW later uses to choose the table.
+        For Each mdr In mdt.Rows
+            vstrLV = New ListViewItem
+            vstrLV.Text = mdr(0)
+            vstrLV.SubItems.Add(mdr(1))
+            vstrLV.SubItems.Add(mdr(2))
+            vstrLV.SubItems.Add(mdr(3))
+            vstrLV.SubItems.Add(mdr(4))
+            lvSearch.Items.Add(vstrLV)
+        Next
+
+        ' This check also guards Items(0) below.
+        If mdt.Rows.Count = 0 Then
+            lblRecord.Text = "No Record found!!"
+        Else
+            Select Case intOption
+                Case 1
+                    If txtSearch.Text = "" Then
+                        lblRecord.Text = mdt.Rows.Count & " Records found using search ALL."
+                    Else
+                        lblRecord.Text = mdt.Rows.Count & " Records found using search by keyword: '" & txtSearch.Text & "'"
+                    End If
+                Case 2
+                    If txtSearch.Text = "" Then
+                        lblRecord.Text = mdt.Rows.Count & " Records found using search by Author: '" & cboAuthor.Text & "'"
+                    Else
+                        lblRecord.Text = mdt.Rows.Count & " Records found using search by combination of Author: '" & _
+                                        cboAuthor.Text & "' and keyword '" & txtSearch.Text & "'"
+                    End If
+
+                Case 3
+                    If txtSearch.Text = "" Then
+                        lblRecord.Text = mdt.Rows.Count & " Records found using search by category: '" & cboCategory.Text & "'"
+                    Else
+                        lblRecord.Text = mdt.Rows.Count & " Records found using search by combination of Category: '" & _
+                                        cboCategory.Text & "' and keyword '" & txtSearch.Text & "'"
+                    End If
+
+                Case 4
+                    If txtSearch.Text = "" Then
+                        lblRecord.Text = mdt.Rows.Count & " Records found using search by Combination of Author and Category."
+                    Else
+                        lblRecord.Text = mdt.Rows.Count & " Records found using search by Combination of Author, Category and keyword '" & _
+                                        txtSearch.Text & "'"
+                    End If
+            End Select
+
+            lvSearch.Focus()
+            ' Select the first row and load its details, so the quote and author panes follow the
+            ' new result.
+            lvSearch.Items(0).Selected = True
+            lvSearch.Select()
+
+            DISPLAYLISTVIEW()
+            SHOWAUTHOR()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' MultiSelect is False, so this loop runs at most once. txtAuthorID briefly holds the category
+    ''' name, and then the row's author ID replaces it for SHOWAUTHOR.
+    ''' </summary>
+    Public Sub DISPLAYLISTVIEW()
+        Dim vstrLV As ListViewItem
+        Dim mstrSQL As String
+        Dim strID As String = ""
+
+        For Each vstrLV In lvSearch.SelectedItems
+            txtAuthorID.Text = vstrLV.Text
+            strID = vstrLV.SubItems(1).Text
+
+            Dim strName As String = txtAuthorID.Text
+            ' These strings must equal the category column values exactly. Any other value leaves
+            ' mstrSQL unset.
+            Select Case strName
+                Case "General"
+                    mstrSQL = "SELECT * FROM " & "01General WHERE ID LIKE ?"
+                Case "Wisdom"
+                    mstrSQL = "SELECT * FROM " & "02Wisdom WHERE ID LIKE ?"
+                Case "Motivational"
+                    mstrSQL = "SELECT * FROM " & "03Motivation WHERE ID LIKE ?"
+                Case "Education"
+                    mstrSQL = "SELECT * FROM " & "04Education WHERE ID LIKE ?"
+                Case "LoveFriend"
+                    mstrSQL = "SELECT * FROM " & "05LoveFriend WHERE ID LIKE ?"
+                Case "Religion"
+                    mstrSQL = "SELECT * FROM " & "06Religion WHERE ID LIKE ?"
+                Case "Investment"
+                    mstrSQL = "SELECT * FROM " & "07Investment WHERE ID LIKE ?"
+                Case "Life"
+                    mstrSQL = "SELECT * FROM " & "08Life WHERE ID LIKE ?"
+                Case "Politics"
+                    mstrSQL = "SELECT * FROM " & "09Politics WHERE ID LIKE ?"
+                Case "Humour"
+                    mstrSQL = "SELECT * FROM " & "10Humour WHERE ID LIKE ?"
+                Case Else
+                    MsgBox("error!" & txtAuthorID.Text)
+
+            End Select
+        Next
+
+        ' An unset string compares equal to "" in VB, so this exits when nothing is selected or no
+        ' case matched.
+        If mstrSQL = "" Then
+            Exit Sub
+        End If
+
+        ' The bare ID carries no wildcards, so LIKE matches it as whole text.
+        CONNECTDATA(mstrSQL, "ALL", strID)
+        mdt = mds.Tables(0)
+
+        For Each mdr In mdt.Rows
+            txtQuote.Text = mdr(2)
+            txtAuthorID.Text = mdr(3)
+            ' A non-blank Remark is appended in parentheses on a new line.
+            If Not Trim(mdr(4)) = "" Then
+                txtQuote.Text &= vbCrLf & "(" & mdr(4) & ")"
+
+            End If
+        Next
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Skips the query when the author is the one already shown, so moving between quotes by the
+    ''' same author costs nothing.
+    ''' </summary>
+    Public Sub SHOWAUTHOR()
+
+
+        If mstrCurrentAuthorID = txtAuthorID.Text Then
+            Exit Sub
+        End If
+        mstrCurrentAuthorID = txtAuthorID.Text
+        ' -- SETTING UP SQL --
+        Dim mstrSQL As String = "SELECT * FROM " & "99AUTHOR WHERE AUTHORID LIKE ?"
+        '-------------------
+
+
+        Dim mdtAuBio As DataTable
+        Dim mdrAuBio As DataRow
+
+        CONNECTDATA(mstrSQL, "99AUTHOR", txtAuthorID.Text)
+        mdtAuBio = mds2.Tables("tblAuthor")
+
+        For Each mdrAuBio In mdtAuBio.Rows
+            ' Column 1 is the name. Columns 2 to 4 form the biography.
+            txtAuthor2.Text = mdrAuBio(1) & vbCrLf & vbCrLf
+            txtAuthor.Text = mdrAuBio(2) & vbCrLf & vbCrLf
+            txtAuthor.Text &= mdrAuBio(3) & vbCrLf & vbCrLf
+            txtAuthor.Text &= mdrAuBio(4) & vbCrLf & vbCrLf
+
+        Next
+
+        'display author pic
+        Try
+            ' The picture file is named after the author ID in the PIC folder under the program's
+            ' base directory. Any load failure falls back to NOPIC.JPG.
+            picAuthor.Image = New Bitmap(AppDomain.CurrentDomain.BaseDirectory & "\PIC\" & txtAuthorID.Text & ".JPG")
+        Catch
+            picAuthor.Image = New Bitmap(AppDomain.CurrentDomain.BaseDirectory & "\PIC\NOPIC.JPG")
+        End Try
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Overload for SQL that takes no parameters.
+    ''' </summary>
+    Public Sub CONNECTDATA(ByVal vstrSQL As String, ByVal vstrTable As String)
+        CONNECTDATA(vstrSQL, vstrTable, New Object() {})
+    End Sub
+
+    ''' <summary>
+    ''' The ? values are added in the order given. OLE DB ignores the "?" names and binds by
+    ''' position. vstrTable chooses the target: "99AUTHOR" goes to mds2/tblAuthor and "ALL" goes to
+    ''' mds/tblQuote.
+    ''' </summary>
+    Private Sub CONNECTDATA(ByVal vstrSQL As String, ByVal vstrTable As String, ByVal ParamArray vobjValues() As Object)
+        Dim mcnMyDatabase As System.Data.OleDb.OleDbConnection
+        Dim mcmdMyProduct As System.Data.OleDb.OleDbCommand
+        Dim mdaMyAdapter As System.Data.OleDb.OleDbDataAdapter
+        ' QUOTE.MDB has no folder, so it is resolved against the current working directory.
+        Dim mstrConnect As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=QUOTE.MDB;Jet OLEDB:Database Password=YOUR_DATABASE_PASSWORD;"
+
+        mcnMyDatabase = New OleDb.OleDbConnection(mstrConnect)
+        mcmdMyProduct = New OleDb.OleDbCommand(vstrSQL, mcnMyDatabase)
+        For Each objValue As Object In vobjValues
+            mcmdMyProduct.Parameters.AddWithValue("?", objValue)
+        Next
+        ' Setup Command Timeout
+        mcmdMyProduct.CommandTimeout = 10
+
+        mdaMyAdapter = New OleDb.OleDbDataAdapter
+        mdaMyAdapter.SelectCommand = mcmdMyProduct
+        mcnMyDatabase.Open()
+
+        Select Case vstrTable
+
+            Case "99AUTHOR"
+                ' Fill appends rows, so the DataSet is cleared first to stop results building up.
+                mds2.Clear()
+                mdaMyAdapter.Fill(mds2, "tblAuthor")
+
+            Case "ALL"
+                mds.Clear()
+                mdaMyAdapter.Fill(mds, "tblQuote")
+
+            Case Else
+                MsgBox("error!Not possible to have other options now...")
+
+        End Select
+
+        mcnMyDatabase.Close()
+
+    End Sub
+
+#End Region
+
+#Region " LIST VIEW "
+    Private Sub lvSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvSearch.Click
+        DISPLAYLISTVIEW()
+        SHOWAUTHOR()
+    End Sub
+
+    Private Sub lvSearch_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvSearch.KeyUp
+        ' KeyUp fires after the selection has moved, so the new row is shown.
+        If e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up Then
+            DISPLAYLISTVIEW()
+            SHOWAUTHOR()
+        End If
+        If e.KeyCode = Keys.Escape Then
+            txtSearch.Focus()
+        End If
+    End Sub
+
+
+#End Region
+
+#Region " TEXTBOX "
+    Private Sub txtSearch_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearch.KeyUp
+
+        ' Enter runs the same search as the button.
+        If e.KeyCode = Keys.Enter Then
+            POPULATEKEYWORD()
+        End If
+
+
+    End Sub
+
+
+#End Region
+
+#Region " FORM LOAD "
+    Private Sub frmSearch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        txtSearch.Focus()
+        TABULATEAUTHORBOX()
+    End Sub
+
+
+    ''' <summary>
+    ''' Fills the combo and both arrays in the same pass, in AUTHORID order. Column 0 is the ID and
+    ''' column 1 is the name.
+    ''' </summary>
+    Public Sub TABULATEAUTHORBOX()
+        Dim mdtAuthor As DataTable
+        Dim mdrAuthor As DataRow
+        ' -- SETTING UP SQL --
+        Dim strSQL As String = "SELECT * FROM " & "99AUTHOR ORDER BY AUTHORID"
+        '-------------------
+
+        Dim intCount As Integer
+
+        CONNECTDATA(strSQL, "99AUTHOR")
+        mdtAuthor = mds2.Tables("tblAuthor")
+
+        cboAuthor.Items.Clear()
+
+
+        For Each mdrAuthor In mdtAuthor.Rows
+            cboAuthor.Items.Add(mdrAuthor(1))
+            mastrAuthorID(intCount) = mdrAuthor(0)
+            mastrAuthorName(intCount) = mdrAuthor(1)
+            intCount = intCount + 1
+        Next
+
+    End Sub
+
+#End Region
+
+#Region " COMBOBOX KEY UP "
+    Private Sub cboAuthor_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboAuthor.KeyUp
+        ' Editing and navigation keys skip the autocomplete. Without this, Backspace would
+        ' complete the text again at once.
+        If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up Or e.KeyCode = Keys.End Or e.KeyCode = Keys.Home Or e.KeyCode = Keys.Next Or e.KeyCode = Keys.Prior Then
+            Exit Sub
+        End If
+
+        ' Store the text and check the location of matched text (all text before and slected text) there COULD BE A CATCH WHEN USING WITH IME (CHINESE)
+        Dim cboText As String = cboAuthor.Text
+        ' FindString returns the first item that starts with the text, ignoring case, or -1 if
+        ' none does.
+        Dim lngIndex As Integer = cboAuthor.FindString(cboText)
+
+        ' If a match is found, show the full text and select the portion that is not in cboText
+        If lngIndex > -1 Then
+            Dim DropText As String = cboAuthor.Items(lngIndex).ToString()
+            cboAuthor.SelectedIndex = lngIndex
+            ' Selecting the completed tail lets the next keystroke replace it. After typing 3
+            ' characters, the selection starts at 3.
+            cboAuthor.SelectionStart = cboText.Length
+            cboAuthor.SelectionLength = DropText.Length
+        End If
+    End Sub
+
+
+#End Region
+
+End Class
