@@ -186,7 +186,7 @@ Public Class frmMain
         Dim s1 As System.Text.StringBuilder
         Dim c As New crypt("encrypt")
 
-        c.filetoopen = "c:\temp355"
+        c.filetoopen = IO.Path.Combine(IO.Path.GetTempPath(), "temp355")
         c.filetosave = System.AppDomain.CurrentDomain.BaseDirectory & "\CHK.DAT"
         c.password = "CRYPT_PASSWORD_PLACEHOLDER"
         Dim value As String = TextBox1.Text
@@ -196,7 +196,7 @@ Public Class frmMain
             Exit Sub
 
         End If
-        Dim filename As String = "c:\temp355"
+        Dim filename As String = IO.Path.Combine(IO.Path.GetTempPath(), "temp355")
         ' The writer and stream are closed before cryptIt runs, so the whole text is on disk at
         ' the path set in filetoopen.
         Dim fs As FileStream = New FileStream(filename, FileMode.Create, FileAccess.Write, FileShare.None)
@@ -213,7 +213,7 @@ Public Class frmMain
         s1 = c.cryptIt()
 
         ' The temporary plain-text file is removed once CHK.DAT has been produced.
-        Dim fi As FileInfo = New FileInfo("c:\temp355")
+        Dim fi As FileInfo = New FileInfo(IO.Path.Combine(IO.Path.GetTempPath(), "temp355"))
 
         fi.Delete()
 
