@@ -361,9 +361,9 @@ Public Class frmSearch
         Try
             ' The picture file is named after the author ID in the PIC folder under the program's
             ' base directory. Any load failure falls back to NOPIC.JPG.
-            picAuthor.Image = New Bitmap(AppDomain.CurrentDomain.BaseDirectory & "\PIC\" & txtAuthorID.Text & ".JPG")
+            picAuthor.Image = New Bitmap(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PIC", txtAuthorID.Text & ".JPG"))
         Catch
-            picAuthor.Image = New Bitmap(AppDomain.CurrentDomain.BaseDirectory & "\PIC\NOPIC.JPG")
+            picAuthor.Image = New Bitmap(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PIC", "NOPIC.JPG"))
         End Try
 
     End Sub
