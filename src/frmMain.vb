@@ -19,7 +19,9 @@ Public Class frmMain
 
     Private Sub frmMain_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If Me.WindowState = FormWindowState.Minimized Then
-            If pblnNotify Then
+            ' Not while the window comes back from the tray: under Mono, Show raises Resize
+            ' while the window is still minimized.
+            If pblnNotify AndAlso NotifyIcon.Visible = False Then
                 Me.WindowState = FormWindowState.Minimized
                 Me.Hide()
                 NotifyIcon.Visible = True
@@ -575,6 +577,7 @@ Public Class frmMain
                 Me.WindowState = FormWindowState.Minimized
                 Me.Hide()
             End If
+            Timer1.Enabled = pblnTimer
 
             Exit Sub
         End If

@@ -153,7 +153,6 @@ Partial Class frmOption
         '
         'btnOK
         '
-        Me.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.btnOK.Location = New System.Drawing.Point(8, 320)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(136, 32)

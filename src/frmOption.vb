@@ -18,6 +18,12 @@ Partial Public Class frmOption
     ''' checking modules or writing the log.
     ''' </summary>
     Private mblnError As Boolean
+    ''' <summary>
+    ''' The settings as the dialog found them, put back by RESTORESETTINGS when OK is refused.
+    ''' </summary>
+    Private mablnModule() As Boolean = CType(pablnModule.Clone(), Boolean())
+    Private mablnSetting() As Boolean = {pblnTimer, pblnNotify, pblnWintitle, pblnUpdateLog}
+    Private maintSetting() As Integer = {pintQuoteMethod, pintTimer, pintTimertype, pintNotifyTimer, pintWinState}
 
     ''' <summary>
     ''' pablnModule entries 1 to 10 map to the category boxes in the same order PROCESSOPTION writes
@@ -256,16 +262,17 @@ Partial Public Class frmOption
 
         PROCESSOPTION()
 
-        ' PROCESSOPTION writes each setting into the globals as it goes, so everything before the
-        ' field that failed is already stored when this returns.
+        ' PROCESSOPTION writes each setting into the globals as it goes, so a refusal puts back
+        ' the settings the dialog found; the dialog stays open for a correction.
         If mblnError = True Then
+            RESTORESETTINGS()
             Exit Sub
         End If
 
-        ' By this point PROCESSOPTION has already set every pablnModule entry to False.
         If mblnModule = False Then ' mblnModule = false means no module is selected
 
             MsgBox("You need to select at least one category of quote to display!", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Attention!")
+            RESTORESETTINGS()
 
         Else ' mblnModule = true means at least one module is selected
 
@@ -295,10 +302,25 @@ Partial Public Class frmOption
                 My.Computer.FileSystem.WriteAllText("ViewHist.txt", txtLog.Text, False)
             End If
 
+            ' Set here, not on the button, so that a refused OK leaves the dialog open.
+            Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Dispose() ' close this form
 
         End If
 
+    End Sub
+
+    Private Sub RESTORESETTINGS()
+        mablnModule.CopyTo(pablnModule, 0)
+        pblnTimer = mablnSetting(0)
+        pblnNotify = mablnSetting(1)
+        pblnWintitle = mablnSetting(2)
+        pblnUpdateLog = mablnSetting(3)
+        pintQuoteMethod = maintSetting(0)
+        pintTimer = maintSetting(1)
+        pintTimertype = maintSetting(2)
+        pintNotifyTimer = maintSetting(3)
+        pintWinState = maintSetting(4)
     End Sub
 
     ''' <summary>

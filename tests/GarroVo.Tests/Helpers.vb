@@ -32,6 +32,17 @@ Public Module Helpers
     End Function
 
     ''' <summary>
+    ''' Lets the forms run until the condition holds, for two seconds at most.
+    ''' </summary>
+    Public Sub WaitFor(ByVal condition As Func(Of Boolean))
+        Dim datEnd As Date = Now.AddSeconds(2)
+        Do Until condition() OrElse Now > datEnd
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>
     ''' Runs action; meanwhile every message box shown is read into the list returned and closed,
     ''' and every other dialog is handed once to onDialog.
     ''' </summary>
@@ -39,6 +50,7 @@ Public Module Helpers
         Dim lstMessages As New List(Of String)
         Dim objSeen As New HashSet(Of Form)
         Dim blnDone As Boolean
+        Dim objFailure As Exception = Nothing
         ' A thread of its own watches, so that dialogs opened from within a dialog are answered
         ' too; what it does to a form runs on the forms' thread through BeginInvoke.
         Dim objWatch As New Threading.Thread(
@@ -58,7 +70,16 @@ Public Module Helpers
                             lstMessages.Add(CStr(frmDialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frmDialog)))
                             frmDialog.BeginInvoke(New Action(AddressOf frmDialog.Close))
                         ElseIf onDialog IsNot Nothing Then
-                            frmDialog.BeginInvoke(New Action(Sub() onDialog(frmDialog)))
+                            frmDialog.BeginInvoke(New Action(
+                                Sub()
+                                    Try
+                                        onDialog(frmDialog)
+                                    Catch objError As Exception
+                                        ' A failed check closes the dialog, and fails the test below.
+                                        objFailure = objError
+                                        frmDialog.Dispose()
+                                    End Try
+                                End Sub))
                         End If
                     Next
                 Loop
@@ -71,6 +92,7 @@ Public Module Helpers
             blnDone = True
             objWatch.Join()
         End Try
+        If objFailure IsNot Nothing Then Throw New Exception("In a dialog: " & objFailure.Message, objFailure)
         Return lstMessages
     End Function
 
@@ -99,7 +121,15 @@ Public Module Child
                 Drive(AddressOf frmQuote.ACTIVATEREGISTER,
                       Sub(frmDialog) CType(frmDialog, frmActivate).btnExit.PerformClick())
                 Environment.Exit(1) ' the program went on
-            Case "run" ' the main window, with the settings as they stand
+            Case "close" ' the main window's close button, after the extend and next buttons
+                Dim frmQuote As frmMain = ShowMain()
+                frmQuote.btnExtend.PerformClick()
+                frmQuote.btnNext.PerformClick()
+                frmQuote.btnClose.PerformClick()
+                Environment.Exit(1) ' the program went on
+            Case "run" ' the main window as the start runs it, with the settings as they stand
+                pintScreenW = Screen.PrimaryScreen.Bounds.Width
+                pintScreenH = Screen.PrimaryScreen.Bounds.Height
                 Application.Run(New frmMain)
         End Select
     End Sub
