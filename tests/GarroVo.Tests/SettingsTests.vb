@@ -173,7 +173,7 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub CornerPositionFollowsTheScreenAndTheExtendedWindow()
+    Public Sub CornerPositionFollowsTheScreenAndTheExtendedWindowAndFreeFloatStays()
         Reset()
         pintScreenW = 1024
         pintScreenH = 768
@@ -186,5 +186,15 @@ Public Class SettingsTests
         mfrmQuote.btnExtend.PerformClick()
         Assert.Equal(288, mfrmQuote.Height)
         Assert.Equal(New Drawing.Point(646, 458), mfrmQuote.Location)
+
+        mfrmQuote.Location = New Drawing.Point(100, 50)
+        Options(Sub(frmSettings)
+                    frmSettings.TabControl1.SelectedTab = frmSettings.tabDisplay
+                    frmSettings.btnFree.PerformClick()
+                    Assert.False(frmSettings.radBottomRight.Checked)
+                    frmSettings.btnOK.PerformClick()
+                End Sub)
+        Assert.Equal(0, pintWinState)
+        Assert.Equal(New Drawing.Point(100, 50), mfrmQuote.Location)
     End Sub
 End Class
