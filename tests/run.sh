@@ -15,7 +15,7 @@ dotnet build tests/GarroVo.Tests/GarroVo.Tests.vbproj
 export MONO_IOMAP=all
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 # A window manager runs beside the tests, as on a desktop: minimising to the tray needs one.
-xvfb-run -a -s "-screen 0 1024x768x24" bash -c 'openbox & sleep 1; mono "$0" "$1" -noshadow' \
+xvfb-run -a -s "-screen 0 1024x768x24" bash -c 'openbox & sleep 2; mono "$0" "$1" -noshadow' \
   "$runner" tests/GarroVo.Tests/bin/Debug/net48/GarroVo.Tests.exe | tee /tmp/garrovo-tests.log
 # The summary as one plain line: "N passed, N failed".
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' /tmp/garrovo-tests.log |

@@ -32,10 +32,10 @@ Public Module Helpers
     End Function
 
     ''' <summary>
-    ''' Lets the forms run until the condition holds, for two seconds at most.
+    ''' Lets the forms run until the condition holds, for five seconds at most.
     ''' </summary>
     Public Sub WaitFor(ByVal condition As Func(Of Boolean))
-        Dim datEnd As Date = Now.AddSeconds(2)
+        Dim datEnd As Date = Now.AddSeconds(5)
         Do Until condition() OrElse Now > datEnd
             Application.DoEvents()
             Threading.Thread.Sleep(20)

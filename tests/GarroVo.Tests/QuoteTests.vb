@@ -105,12 +105,13 @@ Public Class QuoteTests
         Reset()
         mfrmSearchQuote = New frmSearch
         mfrmSearchQuote.Show()
-        mfrmSearchQuote.cboAuthor.Text = "ho"
         ' The box's own KeyUp handler, as a key typed there runs it.
-        GetType(frmSearch).GetMethod("cboAuthor_KeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mfrmSearchQuote, {mfrmSearchQuote.cboAuthor, New KeyEventArgs(Keys.O)})
+        Dim objKeyUp As Reflection.MethodInfo = GetType(frmSearch).GetMethod("cboAuthor_KeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        mfrmSearchQuote.cboAuthor.Text = "ho"
+        objKeyUp.Invoke(mfrmSearchQuote, {mfrmSearchQuote.cboAuthor, New KeyEventArgs(Keys.O)})
         Assert.Equal(-1, mfrmSearchQuote.cboAuthor.SelectedIndex)
         mfrmSearchQuote.cboAuthor.Text = "Ha"
-        GetType(frmSearch).GetMethod("cboAuthor_KeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mfrmSearchQuote, {mfrmSearchQuote.cboAuthor, New KeyEventArgs(Keys.A)})
+        objKeyUp.Invoke(mfrmSearchQuote, {mfrmSearchQuote.cboAuthor, New KeyEventArgs(Keys.A)})
         Assert.Equal("Hana Ruiz", mfrmSearchQuote.cboAuthor.Text)
     End Sub
 End Class
