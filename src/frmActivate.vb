@@ -64,7 +64,7 @@ Public Class frmActivate
     'Procedure to open a URL in the default browser
 
     Private Sub OpenURL(ByVal URL As String)
-        Call System.Diagnostics.Process.Start(URL)
+        Call System.Diagnostics.Process.Start("xdg-open", URL)
     End Sub
 
 End Class

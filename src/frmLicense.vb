@@ -29,6 +29,6 @@ Public Class frmLicense
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

@@ -584,7 +584,7 @@ Partial Public Class frmOption
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        System.Diagnostics.Process.Start("www.quote-maker.example") ' go to the site
+        System.Diagnostics.Process.Start("xdg-open", "http://www.quote-maker.example") ' go to the site
     End Sub
 
     ''' <summary>

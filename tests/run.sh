@@ -4,7 +4,7 @@
 set -euo pipefail
 cd "$(dirname "$0")/.."
 missing=""
-for package in mono-devel libgdiplus xvfb xauth openbox sqlite3; do
+for package in mono-devel libgdiplus xvfb xauth openbox sqlite3 xdg-utils; do
   dpkg -s "$package" >/dev/null 2>&1 || missing="$missing $package"
 done
 if [ -n "$missing" ]; then

@@ -18,9 +18,6 @@ Public Class ActivationTests
                 End If
                 Dim frmGetLic As frmActivate = CType(frmDialog, frmActivate)
                 frmGetLic.btnActivate.PerformClick()
-                ' Mono leaves the owner of a dialog closed by Dispose disabled, though it still
-                ' takes a user's clicks; PerformClick would not.
-                frmGetLic.Enabled = True
                 For intEntry As Integer = 0 To astrEntries.Length - 1 Step 2
                     frmGetLic.txtRegister.Text = astrEntries(intEntry)
                     frmGetLic.txtCode.Text = astrEntries(intEntry + 1)
@@ -55,6 +52,24 @@ Public Class ActivationTests
         Assert.Equal("Unregistered", pstrLicense)
         frmQuote.CHKREGISTER()
         Assert.False(pblnValid)
+    End Sub
+
+    <Fact>
+    Public Sub WebLinksHandTheirAddressesToTheDesktopOpener()
+        Dim strBrowser As String = Path.GetFullPath("browser.sh")
+        Dim strOpened As String = Path.GetFullPath("opened.txt")
+        File.Delete(strOpened)
+        File.WriteAllText(strBrowser, "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & strOpened & """" & vbLf)
+        Process.Start("chmod", "+x """ & strBrowser & """").WaitForExit()
+        Environment.SetEnvironmentVariable("BROWSER", strBrowser)
+        Dim objClick As Reflection.MethodInfo = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Using frmGetLic As New frmActivate, frmSettings As New frmOption
+            objClick.Invoke(frmGetLic.LinkLabel1, {New LinkLabelLinkClickedEventArgs(frmGetLic.LinkLabel1.Links(0))})
+            WaitFor(Function() File.Exists(strOpened))
+            objClick.Invoke(frmSettings.LinkLabel1, {New LinkLabelLinkClickedEventArgs(frmSettings.LinkLabel1.Links(0))})
+            WaitFor(Function() File.ReadAllLines(strOpened).Length = 2)
+        End Using
+        Assert.Equal({"http://www.softvendor.example", "http://www.quote-maker.example"}, File.ReadAllLines(strOpened))
     End Sub
 
     <Fact>
