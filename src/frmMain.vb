@@ -110,7 +110,8 @@ Public Class frmMain
         txtQuote.Text = rs2.Fields("Quote1").Value
         txtAuthor.Text = rs2.Fields("AuthorID").Value
         txtAbout.Text = ""
-        txtRemark.Text = rs2.Fields("Remark").Value
+        ' & "" turns a Null remark into empty text.
+        txtRemark.Text = rs2.Fields("Remark").Value & ""
         ' SHOWAUTHOR reads txtAuthor as the author ID and replaces it with the name or "Unknown".
         ' That is why txtAuthor must be filled first and why the quote gets its "[ name ]" suffix
         ' only afterwards.
@@ -515,7 +516,7 @@ Public Class frmMain
         txtQuote.Text = rs.Fields("Quote1").Value
         txtAuthor.Text = rs.Fields("AuthorID").Value
         txtAbout.Text = ""
-        txtRemark.Text = rs.Fields("Remark").Value
+        txtRemark.Text = rs.Fields("Remark").Value & ""
         SHOWAUTHOR()
         txtQuote.Text = txtQuote.Text & vbCrLf & "[ " & txtAuthor.Text & " ]"
         txtQuote.SelectionStart = 0
@@ -713,7 +714,7 @@ Public Class frmMain
         Else
             ' If several author rows match, the first one is used.
             txtAuthor.Text = rs5.Fields("AUTHOR").Value
-            txtAbout.Text = rs5.Fields("ABOUT1").Value
+            txtAbout.Text = rs5.Fields("ABOUT1").Value & ""
             txtAbout.Text = txtAbout.Text & vbCrLf & rs5.Fields("ABOUT2").Value
             txtAbout.Text = txtAbout.Text & vbCrLf & rs5.Fields("ABOUT3").Value
             txtAbout.Text = txtAbout.Text & vbCrLf & rs5.Fields("ABOUT4").Value

@@ -17,8 +17,8 @@ Public Class frmSearch
     ' ### ARRAY Declaration ###
     Dim mastrAuthorID(200) As String
     ''' <summary>
-    ''' Same index as the cboAuthor items, filled together in TABULATEAUTHORBOX, with slots 0 to
-    ''' 200.
+    ''' Same index as the cboAuthor items, filled together in TABULATEAUTHORBOX, which sizes both
+    ''' arrays to the author rows.
     ''' </summary>
     Dim mastrAuthorName(200) As String
 
@@ -208,7 +208,7 @@ Public Class frmSearch
             vstrLV.SubItems.Add(mdr(1))
             vstrLV.SubItems.Add(mdr(2))
             vstrLV.SubItems.Add(mdr(3))
-            vstrLV.SubItems.Add(mdr(4))
+            vstrLV.SubItems.Add(mdr(4) & "") ' a Null remark as empty text
             lvSearch.Items.Add(vstrLV)
         Next
 
@@ -317,7 +317,7 @@ Public Class frmSearch
             txtQuote.Text = mdr(2)
             txtAuthorID.Text = mdr(3)
             ' A non-blank Remark is appended in parentheses on a new line.
-            If Not Trim(mdr(4)) = "" Then
+            If Not Trim(mdr(4) & "") = "" Then
                 txtQuote.Text &= vbCrLf & "(" & mdr(4) & ")"
 
             End If
@@ -480,6 +480,8 @@ Public Class frmSearch
         mdtAuthor = mds2.Tables("tblAuthor")
 
         cboAuthor.Items.Clear()
+        ReDim mastrAuthorID(mdtAuthor.Rows.Count - 1)
+        ReDim mastrAuthorName(mdtAuthor.Rows.Count - 1)
 
 
         For Each mdrAuthor In mdtAuthor.Rows

@@ -19,6 +19,16 @@ Public Module Helpers
         File.WriteAllLines("Settings.txt", astrLines)
         File.WriteAllText("ViewHist.txt", "")
         File.Delete("CHK.DAT")
+        If File.Exists("QUOTE.built") Then File.Copy("QUOTE.built", "QUOTE.MDB", True) : File.Delete("QUOTE.built")
+    End Sub
+
+    ''' <summary>
+    ''' Runs SQL on the program's QUOTE.MDB with SQLite's command line; the next Reset puts the
+    ''' database back as built.
+    ''' </summary>
+    Public Sub ChangeDatabase(ByVal strSQL As String)
+        If Not File.Exists("QUOTE.built") Then File.Copy("QUOTE.MDB", "QUOTE.built")
+        Process.Start("sqlite3", "QUOTE.MDB """ & strSQL & """").WaitForExit()
     End Sub
 
     ''' <summary>

@@ -101,6 +101,26 @@ Public Class QuoteTests
     End Sub
 
     <Fact>
+    Public Sub NullRemarksAndAboutsAndMoreThan201AuthorsShowAndSearch()
+        Reset("mintID,1")
+        ChangeDatabase("UPDATE [01GENERAL] SET Remark = NULL WHERE ID < 3; UPDATE [99AUTHOR] SET ABOUT1 = NULL, ABOUT2 = NULL WHERE AUTHORID = 'A02'; " &
+                       "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 250) INSERT INTO [99AUTHOR] SELECT 'Z' || (100 + i), 'Zed ' || i, '', '', '', '' FROM n; " &
+                       "UPDATE [08LIFE] SET AuthorID = 'Z350' WHERE ID = 1")
+        mfrmQuote = ShowMain()
+        Assert.StartsWith("The kettle", mfrmQuote.txtQuote.Text)
+        Assert.Equal("", mfrmQuote.txtRemark.Text)
+        Assert.StartsWith(vbCrLf & vbCrLf & "Ran the same bakery", mfrmQuote.txtAbout.Text)
+
+        mfrmSearchQuote = New frmSearch
+        mfrmSearchQuote.Show()
+        Assert.Equal(256, mfrmSearchQuote.cboAuthor.Items.Count)
+        Assert.Equal(1, Search("", 255, -1))
+        Assert.StartsWith("Zed 250", mfrmSearchQuote.txtAuthor2.Text)
+        Search("step", -1, -1) ' General 1, now without a remark, first
+        Assert.Equal("A small step taken today is worth more than a great leap planned for tomorrow.", mfrmSearchQuote.txtQuote.Text)
+    End Sub
+
+    <Fact>
     Public Sub AuthorBoxCompletesTheNameTyped()
         Reset()
         mfrmSearchQuote = New frmSearch
