@@ -60,6 +60,7 @@ Public Class frmMain
 
             Application.Exit()
             MsgBox("Pleast click this program time only. Don't not click many times!! You have to wait for a while for first run of the progtam.")
+            Exit Sub
 
         End If
 
@@ -105,7 +106,7 @@ Public Class frmMain
         pstrDatabaseVer = rs3.Fields("Version").Value
         Me.Text = Me.Text & " (" & pstrDatabaseVer & ")"
 
-        lblModule.Text = "Current Module:" & mastrModule(pintCurModule) & " > " & mintID & "/" & mintTotalrecord & " (WHOLE DATABASE=" & pintTotalData & ")" & "AuID=" & rs.Fields("AuthorId").Value
+        lblModule.Text = "Current Module:" & mastrModule(pintCurModule) & " > " & mintID & "/" & mintTotalrecord & " (WHOLE DATABASE=" & pintTotalData & ")" & "AuID=" & rs2.Fields("AuthorId").Value
         ' RESET FORM DATA
         txtQuote.Text = rs2.Fields("Quote1").Value
         txtAuthor.Text = rs2.Fields("AuthorID").Value
@@ -428,6 +429,7 @@ Public Class frmMain
             objReader.Close()
 
         Catch SettingsError As Exception
+            If objReader IsNot Nothing Then objReader.Close()
             MessageBox.Show(SettingsError.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
@@ -469,6 +471,7 @@ Public Class frmMain
                             rs4.Open(mstrSQL, mCN, 3, 4)
 
                             mintTotalrecord = rs4.RecordCount
+                            rs4.Close()
 
                         End If
 
@@ -498,6 +501,7 @@ Public Class frmMain
                         mstrSQL = "select * from " & mastrModule(pintCurModule) & " ORDER BY ID"
                         rs4.Open(mstrSQL, mCN, 3, 4)
                         mintTotalrecord = rs4.RecordCount
+                        rs4.Close()
                     End If
                 Loop Until blnFound
 
@@ -517,6 +521,7 @@ Public Class frmMain
         txtAuthor.Text = rs.Fields("AuthorID").Value
         txtAbout.Text = ""
         txtRemark.Text = rs.Fields("Remark").Value & ""
+        rs.Close()
         SHOWAUTHOR()
         txtQuote.Text = txtQuote.Text & vbCrLf & "[ " & txtAuthor.Text & " ]"
         txtQuote.SelectionStart = 0
@@ -554,7 +559,11 @@ Public Class frmMain
 
         Else
             pblnExtend = True
-            Me.Height = 288
+            If pblnWintitle Then
+                Me.Height = 280
+            Else
+                Me.Height = 260
+            End If
 
         End If
         ' With pintWinState 0, no case matches and the form moves to the last stored
@@ -719,6 +728,7 @@ Public Class frmMain
             txtAbout.Text = txtAbout.Text & vbCrLf & rs5.Fields("ABOUT3").Value
             txtAbout.Text = txtAbout.Text & vbCrLf & rs5.Fields("ABOUT4").Value
         End If
+        rs5.Close()
 
 
     End Sub
@@ -902,7 +912,7 @@ Public Class frmMain
             mnuPauseTimer.Text = "Resume Timer"
         Else
 
-            Timer1.Start()
+            If pblnTimer Then Timer1.Start() ' only a timer that the settings turn on
             mnuPauseTimer.Text = "Pause Timer"
 
         End If

@@ -29,6 +29,10 @@ Namespace ADODB
             mobjTable = objData.Tables("Recordset")
         End Sub
 
+        Public Sub Close()
+            mobjTable = Nothing
+        End Sub
+
         Public ReadOnly Property RecordCount() As Integer
             Get
                 Return mobjTable.Rows.Count

@@ -184,7 +184,7 @@ Public Class SettingsTests
                 End Sub)
         Assert.Equal(New Drawing.Point(646, 610), mfrmQuote.Location)
         mfrmQuote.btnExtend.PerformClick()
-        Assert.Equal(288, mfrmQuote.Height)
+        Assert.Equal(280, mfrmQuote.Height)
         Assert.Equal(New Drawing.Point(646, 458), mfrmQuote.Location)
 
         mfrmQuote.Location = New Drawing.Point(100, 50)
