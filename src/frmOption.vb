@@ -203,6 +203,7 @@ Partial Public Class frmOption
             ' stops the read and every later line stays out of txtLog.
             If Len(txtLog.Text) + Len(strtemp) > 32767 Then
                 MsgBox("The log file has exceeded the maximum length of 32767 character. Please clear some of it!")
+                strtemp &= vbCrLf & objread.ReadToEnd() ' the lines left out, kept for btnOK to write back
                 Exit Do
             Else
                 txtLog.Text &= strtemp & vbCrLf
@@ -211,8 +212,8 @@ Partial Public Class frmOption
         Loop
         objread.Close()
 
-        ' Holds Nothing when the whole file was read, or the first line that did not fit when the
-        ' loop stopped early.
+        ' Holds Nothing when the whole file was read, or the lines that did not fit when the loop
+        ' stopped early.
         pstrLog = strtemp
 
     End Sub
@@ -296,10 +297,9 @@ Partial Public Class frmOption
             End If
 
             ' ReadOnly is only cleared by btnUnlockLog. The file is replaced with the textbox
-            ' contents, so lines that were not loaded because of the 32767 limit are not written
-            ' back.
+            ' contents, followed by the lines that were not loaded because of the 32767 limit.
             If txtLog.ReadOnly = False Then ' only write if the file is change by the user
-                My.Computer.FileSystem.WriteAllText("ViewHist.txt", txtLog.Text, False)
+                My.Computer.FileSystem.WriteAllText("ViewHist.txt", txtLog.Text & pstrLog, False)
             End If
 
             ' Set here, not on the button, so that a refused OK leaves the dialog open.
@@ -416,8 +416,8 @@ Partial Public Class frmOption
         If chkTimer.CheckState = CheckState.Checked Then ' the timer is enabled
             pblnTimer = True
             ' IsNumeric accepts decimals, which CInt rounds to even: "12.5" gives 12, "12.7" gives
-            ' 13. A number beyond the Integer range makes CInt throw OverflowException.
-            If IsNumeric(txtTimer.Text) = True Then ' check if is numeric
+            ' 13. More seconds than the timer's Integer milliseconds hold are refused as well.
+            If IsNumeric(txtTimer.Text) = True AndAlso Math.Abs(CDbl(txtTimer.Text)) <= Integer.MaxValue \ 1000 Then ' check if is numeric
                 intTempBucket = CInt(txtTimer.Text)
                 If intTempBucket < 0 Then ' if negative, negate
                     intTempBucket = intTempBucket * (-1)
@@ -454,7 +454,7 @@ Partial Public Class frmOption
         If chkTaskbar.CheckState = CheckState.Checked Then ' the timer is enabled
             pblnNotify = True
             intTempBucket = 0
-            If IsNumeric(txtNotifyTimer.Text) = True Then ' check if is numeric
+            If IsNumeric(txtNotifyTimer.Text) = True AndAlso Math.Abs(CDbl(txtNotifyTimer.Text)) <= Integer.MaxValue \ 1000 Then ' check if is numeric
                 intTempBucket = CInt(txtNotifyTimer.Text)
                 If intTempBucket < 0 Then ' if negative, negate
                     intTempBucket = intTempBucket * (-1)
