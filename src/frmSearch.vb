@@ -358,6 +358,7 @@ Public Class frmSearch
         Next
 
         'display author pic
+        If picAuthor.Image IsNot Nothing Then picAuthor.Image.Dispose() ' frees the last picture's file
         Try
             ' The picture file is named after the author ID in the PIC folder under the program's
             ' base directory. Any load failure falls back to NOPIC.JPG.
@@ -400,23 +401,26 @@ Public Class frmSearch
         mdaMyAdapter.SelectCommand = mcmdMyProduct
         mcnMyDatabase.Open()
 
-        Select Case vstrTable
+        Try
+            Select Case vstrTable
 
-            Case "99AUTHOR"
-                ' Fill appends rows, so the DataSet is cleared first to stop results building up.
-                mds2.Clear()
-                mdaMyAdapter.Fill(mds2, "tblAuthor")
+                Case "99AUTHOR"
+                    ' Fill appends rows, so the DataSet is cleared first to stop results building up.
+                    mds2.Clear()
+                    mdaMyAdapter.Fill(mds2, "tblAuthor")
 
-            Case "ALL"
-                mds.Clear()
-                mdaMyAdapter.Fill(mds, "tblQuote")
+                Case "ALL"
+                    mds.Clear()
+                    mdaMyAdapter.Fill(mds, "tblQuote")
 
-            Case Else
-                MsgBox("error!Not possible to have other options now...")
+                Case Else
+                    MsgBox("error!Not possible to have other options now...")
 
-        End Select
+            End Select
 
-        mcnMyDatabase.Close()
+        Finally
+            mcnMyDatabase.Close() ' also when Fill fails
+        End Try
 
     End Sub
 
