@@ -44,14 +44,11 @@ Public Class frmSearch
     ''' the ? parameters by position, so lstValues must match the ? marks in count and order.
     ''' </summary>
     Public Sub POPULATEKEYWORD()
-        Dim strText As String = txtSearch.Text.Trim
-        Dim intText As String = cboAuthor.Text.Trim
-        Dim intCat As String = cboCategory.Text.Trim
         ' An empty box gives "%%", which matches every quote. "love" becomes "%love%".
         Dim strKeyword As String = "%" & txtSearch.Text & "%"
         Dim lstValues As New System.Collections.Generic.List(Of Object)
         Dim intTable As Integer
-        Dim intAuthorNo, intCatNo, intOption As Integer
+        Dim intAuthorNo, intOption As Integer
         Dim vstrLV As ListViewItem
         Dim mstrSQL As String
 
