@@ -49,8 +49,8 @@ Public Class frmSearch
         Dim lstValues As New System.Collections.Generic.List(Of Object)
         Dim intTable As Integer
         Dim intAuthorNo, intOption As Integer
-        Dim vstrLV As ListViewItem
-        Dim mstrSQL As String
+        Dim lviRow As ListViewItem
+        Dim strSQL As String
 
         'None = 0, One = 1, Two = 2, Three = 3, Four = 4
         '---------------------------------------
@@ -83,7 +83,7 @@ Public Class frmSearch
             intOption = 1 'search by KEYWORD ONLY
             ' UNION needs every table to share the same column layout, and it drops duplicate
             ' rows. There is one ? per table, so 10 values.
-            mstrSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ?" & _
+            strSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ?" & _
                     " UNION SELECT * FROM " & "02Wisdom WHERE QUOTE1 LIKE ?" & _
                     " UNION SELECT * FROM " & "03Motivation WHERE QUOTE1 LIKE ?" & _
                     " UNION SELECT * FROM " & "04Education WHERE QUOTE1 LIKE ?" & _
@@ -103,7 +103,7 @@ Public Class frmSearch
             intOption = 2 ' SEARCH BY AUTHOR ID ONLY
             intAuthorNo = cboAuthor.SelectedIndex
             ' Two ? per table, keyword first and then author ID, so 20 values in that order.
-            mstrSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?" _
+            strSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?" _
                     & " UNION (SELECT * FROM " & "02Wisdom WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
                     & " UNION (SELECT * FROM " & "03Motivation WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
                     & " UNION (SELECT * FROM " & "04Education WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
@@ -128,25 +128,25 @@ Public Class frmSearch
             ' "General" maps to 01General.
             Select Case cboCategory.SelectedIndex
                 Case 0
-                    mstrSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ?"
                 Case 1
-                    mstrSQL = "SELECT * FROM " & "02Wisdom WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "02Wisdom WHERE QUOTE1 LIKE ?"
                 Case 2
-                    mstrSQL = "SELECT * FROM " & "03Motivation WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "03Motivation WHERE QUOTE1 LIKE ?"
                 Case 3
-                    mstrSQL = "SELECT * FROM " & "04Education WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "04Education WHERE QUOTE1 LIKE ?"
                 Case 4
-                    mstrSQL = "SELECT * FROM " & "05Lovefriend WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "05Lovefriend WHERE QUOTE1 LIKE ?"
                 Case 5
-                    mstrSQL = "SELECT * FROM " & "06Religion WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "06Religion WHERE QUOTE1 LIKE ?"
                 Case 6
-                    mstrSQL = "SELECT * FROM " & "07Investment WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "07Investment WHERE QUOTE1 LIKE ?"
                 Case 7
-                    mstrSQL = "SELECT * FROM " & "08Life WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "08Life WHERE QUOTE1 LIKE ?"
                 Case 8
-                    mstrSQL = "SELECT * FROM " & "09Politics WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "09Politics WHERE QUOTE1 LIKE ?"
                 Case 9
-                    mstrSQL = "SELECT * FROM " & "10Humour WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "10Humour WHERE QUOTE1 LIKE ?"
             End Select
             lstValues.Clear()
             lstValues.Add(strKeyword)
@@ -160,53 +160,53 @@ Public Class frmSearch
             Select Case cboCategory.SelectedIndex
 
                 Case 0
-                    mstrSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ?"
                 Case 1
-                    mstrSQL = "SELECT * FROM " & "02Wisdom WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "02Wisdom WHERE QUOTE1 LIKE ?"
                 Case 2
-                    mstrSQL = "SELECT * FROM " & "03Motivation WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "03Motivation WHERE QUOTE1 LIKE ?"
                 Case 3
-                    mstrSQL = "SELECT * FROM " & "04Education WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "04Education WHERE QUOTE1 LIKE ?"
                 Case 4
-                    mstrSQL = "SELECT * FROM " & "05Lovefriend WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "05Lovefriend WHERE QUOTE1 LIKE ?"
                 Case 5
-                    mstrSQL = "SELECT * FROM " & "06Religion WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "06Religion WHERE QUOTE1 LIKE ?"
                 Case 6
-                    mstrSQL = "SELECT * FROM " & "07Investment WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "07Investment WHERE QUOTE1 LIKE ?"
                 Case 7
-                    mstrSQL = "SELECT * FROM " & "08Life WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "08Life WHERE QUOTE1 LIKE ?"
                 Case 8
-                    mstrSQL = "SELECT * FROM " & "09Politics WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "09Politics WHERE QUOTE1 LIKE ?"
                 Case 9
-                    mstrSQL = "SELECT * FROM " & "10Humour WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM " & "10Humour WHERE QUOTE1 LIKE ?"
             End Select
             ' Only this option sorts its results.
-            mstrSQL = mstrSQL & " AND AUTHORID LIKE ? ORDER BY ID"
+            strSQL = strSQL & " AND AUTHORID LIKE ? ORDER BY ID"
             lstValues.Clear()
             lstValues.Add(strKeyword)
             lstValues.Add(mastrAuthorID(cboAuthor.SelectedIndex))
 
         End If
 
-        If mstrSQL = "" Then
+        If strSQL = "" Then
             MsgBox("error! strSQL sill nothing at this stage!!")
         End If
 
         ' "ALL" fills mds as "tblQuote", so Tables(0) below is that result.
-        CONNECTDATA(mstrSQL, "ALL", lstValues.ToArray())
+        CONNECTDATA(strSQL, "ALL", lstValues.ToArray())
         mdt = mds.Tables(0)
 
         lvSearch.Items.Clear()
 
         ' Column 0 holds the category name, which DISPLAYLISTVIEW later uses to choose the table.
         For Each mdr In mdt.Rows
-            vstrLV = New ListViewItem
-            vstrLV.Text = mdr(0)
-            vstrLV.SubItems.Add(mdr(1))
-            vstrLV.SubItems.Add(mdr(2))
-            vstrLV.SubItems.Add(mdr(3))
-            vstrLV.SubItems.Add(mdr(4) & "") ' a Null remark as empty text
-            lvSearch.Items.Add(vstrLV)
+            lviRow = New ListViewItem
+            lviRow.Text = mdr(0)
+            lviRow.SubItems.Add(mdr(1))
+            lviRow.SubItems.Add(mdr(2))
+            lviRow.SubItems.Add(mdr(3))
+            lviRow.SubItems.Add(mdr(4) & "") ' a Null remark as empty text
+            lvSearch.Items.Add(lviRow)
         Next
 
         ' This check also guards Items(0) below.
@@ -262,38 +262,38 @@ Public Class frmSearch
     ''' name, and then the row's author ID replaces it for SHOWAUTHOR.
     ''' </summary>
     Public Sub DISPLAYLISTVIEW()
-        Dim vstrLV As ListViewItem
-        Dim mstrSQL As String
+        Dim lviRow As ListViewItem
+        Dim strSQL As String
         Dim strID As String = ""
 
-        For Each vstrLV In lvSearch.SelectedItems
-            txtAuthorID.Text = vstrLV.Text
-            strID = vstrLV.SubItems(1).Text
+        For Each lviRow In lvSearch.SelectedItems
+            txtAuthorID.Text = lviRow.Text
+            strID = lviRow.SubItems(1).Text
 
             Dim strName As String = txtAuthorID.Text
             ' These strings must equal the category column values exactly. Any other value leaves
-            ' mstrSQL unset.
+            ' strSQL unset.
             Select Case strName
                 Case "General"
-                    mstrSQL = "SELECT * FROM " & "01General WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM " & "01General WHERE ID LIKE ?"
                 Case "Wisdom"
-                    mstrSQL = "SELECT * FROM " & "02Wisdom WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM " & "02Wisdom WHERE ID LIKE ?"
                 Case "Motivational"
-                    mstrSQL = "SELECT * FROM " & "03Motivation WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM " & "03Motivation WHERE ID LIKE ?"
                 Case "Education"
-                    mstrSQL = "SELECT * FROM " & "04Education WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM " & "04Education WHERE ID LIKE ?"
                 Case "LoveFriend"
-                    mstrSQL = "SELECT * FROM " & "05LoveFriend WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM " & "05LoveFriend WHERE ID LIKE ?"
                 Case "Religion"
-                    mstrSQL = "SELECT * FROM " & "06Religion WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM " & "06Religion WHERE ID LIKE ?"
                 Case "Investment"
-                    mstrSQL = "SELECT * FROM " & "07Investment WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM " & "07Investment WHERE ID LIKE ?"
                 Case "Life"
-                    mstrSQL = "SELECT * FROM " & "08Life WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM " & "08Life WHERE ID LIKE ?"
                 Case "Politics"
-                    mstrSQL = "SELECT * FROM " & "09Politics WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM " & "09Politics WHERE ID LIKE ?"
                 Case "Humour"
-                    mstrSQL = "SELECT * FROM " & "10Humour WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM " & "10Humour WHERE ID LIKE ?"
                 Case Else
                     MsgBox("error!" & txtAuthorID.Text)
 
@@ -302,12 +302,12 @@ Public Class frmSearch
 
         ' An unset string compares equal to "" in VB, so this exits when nothing is selected or no
         ' case matched.
-        If mstrSQL = "" Then
+        If strSQL = "" Then
             Exit Sub
         End If
 
         ' The bare ID carries no wildcards, so LIKE matches it as whole text.
-        CONNECTDATA(mstrSQL, "ALL", strID)
+        CONNECTDATA(strSQL, "ALL", strID)
         mdt = mds.Tables(0)
 
         For Each mdr In mdt.Rows
@@ -335,22 +335,22 @@ Public Class frmSearch
         End If
         mstrCurrentAuthorID = txtAuthorID.Text
         ' -- SETTING UP SQL --
-        Dim mstrSQL As String = "SELECT * FROM " & "99AUTHOR WHERE AUTHORID LIKE ?"
+        Dim strSQL As String = "SELECT * FROM " & "99AUTHOR WHERE AUTHORID LIKE ?"
         '-------------------
 
 
-        Dim mdtAuBio As DataTable
-        Dim mdrAuBio As DataRow
+        Dim dtAuBio As DataTable
+        Dim drAuBio As DataRow
 
-        CONNECTDATA(mstrSQL, "99AUTHOR", txtAuthorID.Text)
-        mdtAuBio = mds2.Tables("tblAuthor")
+        CONNECTDATA(strSQL, "99AUTHOR", txtAuthorID.Text)
+        dtAuBio = mds2.Tables("tblAuthor")
 
-        For Each mdrAuBio In mdtAuBio.Rows
+        For Each drAuBio In dtAuBio.Rows
             ' Column 1 is the name. Columns 2 to 4 form the biography.
-            txtAuthor2.Text = mdrAuBio(1) & vbCrLf & vbCrLf
-            txtAuthor.Text = mdrAuBio(2) & vbCrLf & vbCrLf
-            txtAuthor.Text &= mdrAuBio(3) & vbCrLf & vbCrLf
-            txtAuthor.Text &= mdrAuBio(4) & vbCrLf & vbCrLf
+            txtAuthor2.Text = drAuBio(1) & vbCrLf & vbCrLf
+            txtAuthor.Text = drAuBio(2) & vbCrLf & vbCrLf
+            txtAuthor.Text &= drAuBio(3) & vbCrLf & vbCrLf
+            txtAuthor.Text &= drAuBio(4) & vbCrLf & vbCrLf
 
         Next
 
@@ -380,23 +380,23 @@ Public Class frmSearch
     ''' mds/tblQuote.
     ''' </summary>
     Private Sub CONNECTDATA(ByVal vstrSQL As String, ByVal vstrTable As String, ByVal ParamArray vobjValues() As Object)
-        Dim mcnMyDatabase As System.Data.OleDb.OleDbConnection
-        Dim mcmdMyProduct As System.Data.OleDb.OleDbCommand
-        Dim mdaMyAdapter As System.Data.OleDb.OleDbDataAdapter
+        Dim cnDatabase As System.Data.OleDb.OleDbConnection
+        Dim cmdQuery As System.Data.OleDb.OleDbCommand
+        Dim daAdapter As System.Data.OleDb.OleDbDataAdapter
         ' QUOTE.MDB has no folder, so it is resolved against the current working directory.
-        Dim mstrConnect As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=QUOTE.MDB;Jet OLEDB:Database Password=YOUR_DATABASE_PASSWORD;"
+        Dim strConnect As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=QUOTE.MDB;Jet OLEDB:Database Password=YOUR_DATABASE_PASSWORD;"
 
-        mcnMyDatabase = New OleDb.OleDbConnection(mstrConnect)
-        mcmdMyProduct = New OleDb.OleDbCommand(vstrSQL, mcnMyDatabase)
+        cnDatabase = New OleDb.OleDbConnection(strConnect)
+        cmdQuery = New OleDb.OleDbCommand(vstrSQL, cnDatabase)
         For Each objValue As Object In vobjValues
-            mcmdMyProduct.Parameters.AddWithValue("?", objValue)
+            cmdQuery.Parameters.AddWithValue("?", objValue)
         Next
         ' Setup Command Timeout
-        mcmdMyProduct.CommandTimeout = 10
+        cmdQuery.CommandTimeout = 10
 
-        mdaMyAdapter = New OleDb.OleDbDataAdapter
-        mdaMyAdapter.SelectCommand = mcmdMyProduct
-        mcnMyDatabase.Open()
+        daAdapter = New OleDb.OleDbDataAdapter
+        daAdapter.SelectCommand = cmdQuery
+        cnDatabase.Open()
 
         Try
             Select Case vstrTable
@@ -404,11 +404,11 @@ Public Class frmSearch
                 Case "99AUTHOR"
                     ' Fill appends rows, so the DataSet is cleared first to stop results building up.
                     mds2.Clear()
-                    mdaMyAdapter.Fill(mds2, "tblAuthor")
+                    daAdapter.Fill(mds2, "tblAuthor")
 
                 Case "ALL"
                     mds.Clear()
-                    mdaMyAdapter.Fill(mds, "tblQuote")
+                    daAdapter.Fill(mds, "tblQuote")
 
                 Case Else
                     MsgBox("error!Not possible to have other options now...")
@@ -416,7 +416,7 @@ Public Class frmSearch
             End Select
 
         Finally
-            mcnMyDatabase.Close() ' also when Fill fails
+            cnDatabase.Close() ' also when Fill fails
         End Try
 
     End Sub
@@ -469,8 +469,8 @@ Public Class frmSearch
     ''' column 1 is the name.
     ''' </summary>
     Public Sub TABULATEAUTHORBOX()
-        Dim mdtAuthor As DataTable
-        Dim mdrAuthor As DataRow
+        Dim dtAuthor As DataTable
+        Dim drAuthor As DataRow
         ' -- SETTING UP SQL --
         Dim strSQL As String = "SELECT * FROM " & "99AUTHOR ORDER BY AUTHORID"
         '-------------------
@@ -478,17 +478,17 @@ Public Class frmSearch
         Dim intCount As Integer
 
         CONNECTDATA(strSQL, "99AUTHOR")
-        mdtAuthor = mds2.Tables("tblAuthor")
+        dtAuthor = mds2.Tables("tblAuthor")
 
         cboAuthor.Items.Clear()
-        ReDim mastrAuthorID(mdtAuthor.Rows.Count - 1)
-        ReDim mastrAuthorName(mdtAuthor.Rows.Count - 1)
+        ReDim mastrAuthorID(dtAuthor.Rows.Count - 1)
+        ReDim mastrAuthorName(dtAuthor.Rows.Count - 1)
 
 
-        For Each mdrAuthor In mdtAuthor.Rows
-            cboAuthor.Items.Add(mdrAuthor(1))
-            mastrAuthorID(intCount) = mdrAuthor(0)
-            mastrAuthorName(intCount) = mdrAuthor(1)
+        For Each drAuthor In dtAuthor.Rows
+            cboAuthor.Items.Add(drAuthor(1))
+            mastrAuthorID(intCount) = drAuthor(0)
+            mastrAuthorName(intCount) = drAuthor(1)
             intCount = intCount + 1
         Next
 
@@ -505,18 +505,18 @@ Public Class frmSearch
         End If
 
         ' Store the text and check the location of matched text (all text before and slected text) there COULD BE A CATCH WHEN USING WITH IME (CHINESE)
-        Dim cboText As String = cboAuthor.Text
+        Dim strText As String = cboAuthor.Text
         ' FindString returns the first item that starts with the text, ignoring case, or -1 if
         ' none does.
-        Dim lngIndex As Integer = cboAuthor.FindString(cboText)
+        Dim intIndex As Integer = cboAuthor.FindString(strText)
 
-        ' If a match is found, show the full text and select the portion that is not in cboText
-        If lngIndex > -1 Then
-            Dim DropText As String = cboAuthor.Items(lngIndex).ToString()
-            cboAuthor.SelectedIndex = lngIndex
+        ' If a match is found, show the full text and select the portion that is not in strText
+        If intIndex > -1 Then
+            Dim DropText As String = cboAuthor.Items(intIndex).ToString()
+            cboAuthor.SelectedIndex = intIndex
             ' Selecting the completed tail lets the next keystroke replace it. After typing 3
             ' characters, the selection starts at 3.
-            cboAuthor.SelectionStart = cboText.Length
+            cboAuthor.SelectionStart = strText.Length
             cboAuthor.SelectionLength = DropText.Length
         End If
     End Sub
