@@ -83,16 +83,16 @@ Public Class frmSearch
             intOption = 1 'search by KEYWORD ONLY
             ' UNION needs every table to share the same column layout, and it drops duplicate
             ' rows. There is one ? per table, so 10 values.
-            strSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ?" & _
-                    " UNION SELECT * FROM " & "02Wisdom WHERE QUOTE1 LIKE ?" & _
-                    " UNION SELECT * FROM " & "03Motivation WHERE QUOTE1 LIKE ?" & _
-                    " UNION SELECT * FROM " & "04Education WHERE QUOTE1 LIKE ?" & _
-                    " UNION SELECT * FROM " & "05Lovefriend WHERE QUOTE1 LIKE ?" & _
-                    " UNION SELECT * FROM " & "06Religion WHERE QUOTE1 LIKE ?" & _
-                    " UNION SELECT * FROM " & "07Investment WHERE QUOTE1 LIKE ?" & _
-                    " UNION SELECT * FROM " & "08Life WHERE QUOTE1 LIKE ?" & _
-                    " UNION SELECT * FROM " & "09Politics WHERE QUOTE1 LIKE ?" & _
-                    " UNION SELECT * FROM " & "10Humour WHERE QUOTE1 LIKE ?"
+            strSQL = "SELECT * FROM 01General WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM 02Wisdom WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM 03Motivation WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM 04Education WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM 05Lovefriend WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM 06Religion WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM 07Investment WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM 08Life WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM 09Politics WHERE QUOTE1 LIKE ?" & _
+                    " UNION SELECT * FROM 10Humour WHERE QUOTE1 LIKE ?"
             lstValues.Clear()
             For intTable = 1 To 10
                 lstValues.Add(strKeyword)
@@ -103,16 +103,16 @@ Public Class frmSearch
             intOption = 2 ' SEARCH BY AUTHOR ID ONLY
             intAuthorNo = cboAuthor.SelectedIndex
             ' Two ? per table, keyword first and then author ID, so 20 values in that order.
-            strSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?" _
-                    & " UNION (SELECT * FROM " & "02Wisdom WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
-                    & " UNION (SELECT * FROM " & "03Motivation WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
-                    & " UNION (SELECT * FROM " & "04Education WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
-                    & " UNION (SELECT * FROM " & "05Lovefriend WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
-                    & " UNION (SELECT * FROM " & "06Religion WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
-                    & " UNION (SELECT * FROM " & "07Investment WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
-                    & " UNION (SELECT * FROM " & "08Life WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
-                    & " UNION (SELECT * FROM " & "09Politics WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
-                    & " UNION (SELECT * FROM " & "10Humour WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)"
+            strSQL = "SELECT * FROM 01General WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?" _
+                    & " UNION (SELECT * FROM 02Wisdom WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM 03Motivation WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM 04Education WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM 05Lovefriend WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM 06Religion WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM 07Investment WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM 08Life WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM 09Politics WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)" _
+                    & " UNION (SELECT * FROM 10Humour WHERE QUOTE1 LIKE ? AND AUTHORID LIKE ?)"
             lstValues.Clear()
             For intTable = 1 To 10
                 lstValues.Add(strKeyword)
@@ -128,25 +128,25 @@ Public Class frmSearch
             ' "General" maps to 01General.
             Select Case cboCategory.SelectedIndex
                 Case 0
-                    strSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 01General WHERE QUOTE1 LIKE ?"
                 Case 1
-                    strSQL = "SELECT * FROM " & "02Wisdom WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 02Wisdom WHERE QUOTE1 LIKE ?"
                 Case 2
-                    strSQL = "SELECT * FROM " & "03Motivation WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 03Motivation WHERE QUOTE1 LIKE ?"
                 Case 3
-                    strSQL = "SELECT * FROM " & "04Education WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 04Education WHERE QUOTE1 LIKE ?"
                 Case 4
-                    strSQL = "SELECT * FROM " & "05Lovefriend WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 05Lovefriend WHERE QUOTE1 LIKE ?"
                 Case 5
-                    strSQL = "SELECT * FROM " & "06Religion WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 06Religion WHERE QUOTE1 LIKE ?"
                 Case 6
-                    strSQL = "SELECT * FROM " & "07Investment WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 07Investment WHERE QUOTE1 LIKE ?"
                 Case 7
-                    strSQL = "SELECT * FROM " & "08Life WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 08Life WHERE QUOTE1 LIKE ?"
                 Case 8
-                    strSQL = "SELECT * FROM " & "09Politics WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 09Politics WHERE QUOTE1 LIKE ?"
                 Case 9
-                    strSQL = "SELECT * FROM " & "10Humour WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 10Humour WHERE QUOTE1 LIKE ?"
             End Select
             lstValues.Clear()
             lstValues.Add(strKeyword)
@@ -160,25 +160,25 @@ Public Class frmSearch
             Select Case cboCategory.SelectedIndex
 
                 Case 0
-                    strSQL = "SELECT * FROM " & "01General WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 01General WHERE QUOTE1 LIKE ?"
                 Case 1
-                    strSQL = "SELECT * FROM " & "02Wisdom WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 02Wisdom WHERE QUOTE1 LIKE ?"
                 Case 2
-                    strSQL = "SELECT * FROM " & "03Motivation WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 03Motivation WHERE QUOTE1 LIKE ?"
                 Case 3
-                    strSQL = "SELECT * FROM " & "04Education WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 04Education WHERE QUOTE1 LIKE ?"
                 Case 4
-                    strSQL = "SELECT * FROM " & "05Lovefriend WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 05Lovefriend WHERE QUOTE1 LIKE ?"
                 Case 5
-                    strSQL = "SELECT * FROM " & "06Religion WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 06Religion WHERE QUOTE1 LIKE ?"
                 Case 6
-                    strSQL = "SELECT * FROM " & "07Investment WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 07Investment WHERE QUOTE1 LIKE ?"
                 Case 7
-                    strSQL = "SELECT * FROM " & "08Life WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 08Life WHERE QUOTE1 LIKE ?"
                 Case 8
-                    strSQL = "SELECT * FROM " & "09Politics WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 09Politics WHERE QUOTE1 LIKE ?"
                 Case 9
-                    strSQL = "SELECT * FROM " & "10Humour WHERE QUOTE1 LIKE ?"
+                    strSQL = "SELECT * FROM 10Humour WHERE QUOTE1 LIKE ?"
             End Select
             ' Only this option sorts its results.
             strSQL = strSQL & " AND AUTHORID LIKE ? ORDER BY ID"
@@ -275,25 +275,25 @@ Public Class frmSearch
             ' strSQL unset.
             Select Case strName
                 Case "General"
-                    strSQL = "SELECT * FROM " & "01General WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM 01General WHERE ID LIKE ?"
                 Case "Wisdom"
-                    strSQL = "SELECT * FROM " & "02Wisdom WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM 02Wisdom WHERE ID LIKE ?"
                 Case "Motivational"
-                    strSQL = "SELECT * FROM " & "03Motivation WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM 03Motivation WHERE ID LIKE ?"
                 Case "Education"
-                    strSQL = "SELECT * FROM " & "04Education WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM 04Education WHERE ID LIKE ?"
                 Case "LoveFriend"
-                    strSQL = "SELECT * FROM " & "05LoveFriend WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM 05LoveFriend WHERE ID LIKE ?"
                 Case "Religion"
-                    strSQL = "SELECT * FROM " & "06Religion WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM 06Religion WHERE ID LIKE ?"
                 Case "Investment"
-                    strSQL = "SELECT * FROM " & "07Investment WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM 07Investment WHERE ID LIKE ?"
                 Case "Life"
-                    strSQL = "SELECT * FROM " & "08Life WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM 08Life WHERE ID LIKE ?"
                 Case "Politics"
-                    strSQL = "SELECT * FROM " & "09Politics WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM 09Politics WHERE ID LIKE ?"
                 Case "Humour"
-                    strSQL = "SELECT * FROM " & "10Humour WHERE ID LIKE ?"
+                    strSQL = "SELECT * FROM 10Humour WHERE ID LIKE ?"
                 Case Else
                     MsgBox("error!" & txtAuthorID.Text)
 
@@ -335,7 +335,7 @@ Public Class frmSearch
         End If
         mstrCurrentAuthorID = txtAuthorID.Text
         ' -- SETTING UP SQL --
-        Dim strSQL As String = "SELECT * FROM " & "99AUTHOR WHERE AUTHORID LIKE ?"
+        Dim strSQL As String = "SELECT * FROM 99AUTHOR WHERE AUTHORID LIKE ?"
         '-------------------
 
 
@@ -472,7 +472,7 @@ Public Class frmSearch
         Dim dtAuthor As DataTable
         Dim drAuthor As DataRow
         ' -- SETTING UP SQL --
-        Dim strSQL As String = "SELECT * FROM " & "99AUTHOR ORDER BY AUTHORID"
+        Dim strSQL As String = "SELECT * FROM 99AUTHOR ORDER BY AUTHORID"
         '-------------------
 
         Dim intCount As Integer
