@@ -320,7 +320,7 @@ Public Class frmMain
             objReader = IO.File.OpenText(SettingPath)
             Dim strRead As String
 
-            For i = 1 To 10
+            For i = 1 To mintTotalModule
 
                 strRead = objReader.ReadLine() ' *********************** START WITH GENERAL
                 ' Only the text after the first comma matters; the label is ignored. For
@@ -331,9 +331,9 @@ Public Class frmMain
                 Assigned = CInt(strRead.Substring(Location + 1))
                 ' Only the value 1 counts as enabled; any other number disables the module.
                 If Assigned = 1 Then
-                    pablnModule(CInt(i)) = True
+                    pablnModule(i) = True
                 Else
-                    pablnModule(CInt(i)) = False
+                    pablnModule(i) = False
                 End If
 
             Next
@@ -453,9 +453,7 @@ Public Class frmMain
                 If mintID = mintTotalrecord Then
 
                     mintID = 0 'RESET COUNTER TO LIST FIRST OF EACH MODULE
-                    Dim i As Integer
                     Dim blnFound As Boolean
-                    i = 1
                     blnFound = False ' NOT FOUND MODULES
                     Do ' ********************LOOP IS TO FIND INCLUDED MODULE
 
@@ -465,7 +463,7 @@ Public Class frmMain
                         End If
                         If pablnModule(pintCurModule) Then '' IF TRUE = MODULES
                             blnFound = True
-                            Dim rs4 As Object = New ADODB.Recordset
+                            Dim rs4 As ADODB.Recordset = New ADODB.Recordset
 
                             mstrSQL = "select * from " & mastrModule(pintCurModule) & " ORDER BY ID"
                             rs4.Open(mstrSQL, mCN, 3, 4)
@@ -496,7 +494,7 @@ Public Class frmMain
                     If pablnModule(intRandom) Then
                         pintCurModule = intRandom
                         blnFound = True
-                        Dim rs4 As Object = New ADODB.Recordset
+                        Dim rs4 As ADODB.Recordset = New ADODB.Recordset
 
                         mstrSQL = "select * from " & mastrModule(pintCurModule) & " ORDER BY ID"
                         rs4.Open(mstrSQL, mCN, 3, 4)
@@ -707,10 +705,6 @@ Public Class frmMain
         Call UPDATESETTINGS()
     End Sub
     Public Sub SHOWAUTHOR()
-        Dim strAuthorID As String
-
-        strAuthorID = txtAuthor.Text.Trim
-
         Dim rs5 As ADODB.Recordset = New ADODB.Recordset
 
         ' Single quotes are doubled so the ID stays one SQL string literal. With no match, the
